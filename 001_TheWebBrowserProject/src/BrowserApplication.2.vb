@@ -1,0 +1,4 @@
+Partial Public Class BrowserApplication
+    Inherits System.Windows.Forms.UserControl
+
+End Class
