@@ -31,6 +31,7 @@ Partial Class History
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
         Me.Label3 = New System.Windows.Forms.Label
+        Me.bwd = New System.Windows.Forms.Label
         Me.Panel5 = New System.Windows.Forms.Panel
         Me.Panel2.SuspendLayout()
         Me.Panel4.SuspendLayout()
@@ -110,6 +111,7 @@ Partial Class History
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(251, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.Panel1.Controls.Add(Me.bwd)
         Me.Panel1.Controls.Add(Me.LinkLabel1)
         Me.Panel1.Controls.Add(Me.Label3)
         Me.Panel1.Controls.Add(Me.Panel4)
@@ -143,6 +145,18 @@ Partial Class History
         Me.Label3.Size = New System.Drawing.Size(68, 25)
         Me.Label3.TabIndex = 67
         Me.Label3.Text = "History"
+        '
+        'bwd
+        '
+        Me.bwd.AutoSize = True
+        Me.bwd.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bwd.ForeColor = System.Drawing.Color.Green
+        Me.bwd.Location = New System.Drawing.Point(260, 34)
+        Me.bwd.Name = "bwd"
+        Me.bwd.Size = New System.Drawing.Size(170, 17)
+        Me.bwd.TabIndex = 69
+        Me.bwd.Text = "Your browsing history has been deleted."
+        Me.bwd.Visible = False
         '
         'Panel5
         '
@@ -182,5 +196,6 @@ Partial Class History
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents bwd As System.Windows.Forms.Label
 
 End Class

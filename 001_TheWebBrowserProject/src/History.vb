@@ -188,7 +188,7 @@ Partial Public Class History
     Private Sub History_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         MainApplication.drawElementBorder(e.Graphics, Me, True, True, False, True)
     End Sub
-    Private Sub Link_Click(ByVal sender As Label, ByVal e As System.EventArgs)
+    Private Sub Link_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim firstPart As String() = sender.Text.Split(" ")
         ' And binds tighter than Or, so this is either a dotted text with no spaces, or a first
         ' word containing ":/" or ":\".
@@ -211,7 +211,7 @@ Partial Public Class History
             End If
         End If
     End Sub
-    Private Sub Panel_Paint(ByVal sender As System.Windows.Forms.Panel, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         ' drawEyeCandy is one flag shared by all rows, so only the panel being refreshed shows it.
         ' It is suppressed while initDone is False during a rebuild.
         If drawEyeCandy And initDone Then
@@ -219,22 +219,22 @@ Partial Public Class History
             MainApplication.drawElementBorder(e.Graphics, sender, True, True, True, True)
         End If
     End Sub
-    Private Sub Panel_Over(ByVal sender As System.Windows.Forms.Panel, ByVal e As System.EventArgs)
+    Private Sub Panel_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         drawEyeCandy = True
         sender.Refresh()
 
     End Sub
-    Private Sub Panel_Out(ByVal sender As System.Windows.Forms.Panel, ByVal e As System.EventArgs)
+    Private Sub Panel_Out(ByVal sender As Object, ByVal e As System.EventArgs)
         drawEyeCandy = False
         sender.Refresh()
     End Sub
-    Private Sub DrawEyeCandyLabel_Over(ByVal sender As System.Windows.Forms.Label, ByVal e As System.EventArgs)
+    Private Sub DrawEyeCandyLabel_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Entering a child label raises MouseLeave on its panel, so this restores the highlight on
         ' the parent.
         Dim parentPanel As Control = sender.Parent
         Panel_Over(CType(parentPanel, Panel), New System.EventArgs)
     End Sub
-    Private Sub DrawEyeCandyLabel_Out(ByVal sender As System.Windows.Forms.Label, ByVal e As System.EventArgs)
+    Private Sub DrawEyeCandyLabel_Out(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim parentPanel As Control = sender.Parent
         Panel_Out(CType(parentPanel, Panel), New System.EventArgs)
     End Sub
@@ -243,7 +243,7 @@ Partial Public Class History
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         History_Resize(Me, New System.EventArgs)
     End Sub
-    Private Sub AlignItemTitleToRight(ByVal sender As Label, ByVal e As System.EventArgs)
+    Private Sub AlignItemTitleToRight(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Item(0) and Item(1) are positions in the panel's Controls order. BringToFront at 330
         ' moves the title to index 0, so reordering those calls changes which labels are measured
         ' here.

@@ -1,4 +1,0 @@
-Partial Public Class BrowserApplication
-    Inherits System.Windows.Forms.UserControl
-
-End Class
