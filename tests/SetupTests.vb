@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Setup = Super_Web_14._1_Setup
 
 ''' <summary>
@@ -10,8 +9,6 @@ Imports Setup = Super_Web_14._1_Setup
 Public Class SetupTests
     Implements IDisposable
 
-    Shared ReadOnly profile As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-    Shared ReadOnly data As String = Path.Combine(Path.GetDirectoryName(profile), "Super Web")
     Shared ReadOnly instdir As String = Path.Combine(profile, "Zaltalia Super Web")
 
     Sub New()
@@ -26,10 +23,6 @@ Public Class SetupTests
         Setup.My.MyProject.Forms.Form4.Dispose()
         Setup.My.MyProject.Forms.Form3.Dispose()
         Setup.My.MyProject.Forms.Form2.Dispose()
-    End Sub
-
-    Friend Shared Sub Tick(ByVal timer As Timer)
-        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Install, then the step that Timer1 starts five seconds later, then Timer2's finish.</summary>

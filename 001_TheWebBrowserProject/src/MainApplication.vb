@@ -71,7 +71,7 @@ Public Class MainApplication
             Dim site = sites(i).Trim.Substring(2)
             If site <> "" Then
                 Dim thumbnail = If(My.Computer.FileSystem.FileExists(folder & i & ".jpg"), "<img src=""" & i & ".jpg"" alt="""">", "")
-                page.Append("<p><a href=""" & If(site.Contains("://"), site, "http://" & site) & """>" & thumbnail & Net.WebUtility.HtmlEncode(names(i).Trim.Substring(2)) & "</a></p>" & vbCrLf)
+                page.Append("<p><a href=""" & BrowserApplication.returnAddress(site) & """>" & thumbnail & Net.WebUtility.HtmlEncode(names(i).Trim.Substring(2)) & "</a></p>" & vbCrLf)
             End If
         Next
         My.Computer.FileSystem.WriteAllText(folder & "new_tab.html", page.Append("</body>" & vbCrLf & "</html>" & vbCrLf).ToString, False)

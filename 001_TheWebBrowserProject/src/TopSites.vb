@@ -91,8 +91,9 @@ Public Class TopSites
     Private Sub finishSaving()
         ' A failing step, such as the picture save, is skipped and the rest still run.
         On Error Resume Next
-        ' The thumbnail is named by the zero-based slot, e.g. "Top site #4" is saved as "3.jpg".
-        thePic.Save(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) & "\Super Web\" & ListBox1.SelectedIndex.ToString & ".jpg")
+        ' The thumbnail is named by the zero-based slot, e.g. "Top site #4" is saved as "3.jpg". The
+        ' path uses forward slashes, as NewTabButton's do, since the picture is saved by native code.
+        thePic.Save(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) & "/Super Web/" & ListBox1.SelectedIndex.ToString & ".jpg")
         data_Array(ListBox1.SelectedIndex) = TextBox1.Text
         data_names_Array(ListBox1.SelectedIndex) = TextBox2.Text
         ' Must write before refreshing, since refreshItems rereads the files.

@@ -23,7 +23,7 @@ Partial Class trawin
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
+        Me.WebBrowser1 = New The_Web_Browser_Project.WebBrowserView()
         Me.SuspendLayout()
         '
         'WebBrowser1
@@ -46,5 +46,5 @@ Partial Class trawin
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser1 As The_Web_Browser_Project.WebBrowserView
 End Class

@@ -105,7 +105,8 @@ Public Class Form3
         End If
 
         ' Each data file is written only when it is absent, so a reinstall keeps the user's
-        ' existing downloads, history and top-site lists.
+        ' existing downloads, history and top-site lists. The top-site lists are written in ASCII,
+        ' with no byte order mark, since TopSites reads them back with FileOpen.
         If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\dls_name.ini") = False Then
             My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\dls_name.ini", "", False)
         End If
@@ -131,11 +132,11 @@ Public Class Form3
         End If
 
         If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\topSites.ini") = False Then
-            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\topSites.ini", My.Resources.topSites, False)
+            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\topSites.ini", My.Resources.topSites, False, System.Text.Encoding.ASCII)
         End If
 
         If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\topSites_names.ini") = False Then
-            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\topSites_names.ini", My.Resources.topSites_names, False)
+            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\topSites_names.ini", My.Resources.topSites_names, False, System.Text.Encoding.ASCII)
         End If
         info.Text = "Setting up system restore point"
         ProgressBar1.Value = 65

@@ -66,15 +66,18 @@ Namespace Awesomium.Windows.Forms
             End Set
         End Property
 
+        ''' <summary>Throws, as the real control does, when there is no page to go back to.</summary>
         Public Sub GoBack()
+            Dim previous = backList.Pop()
             forwardList.Push(_source)
-            _source = backList.Pop()
+            _source = previous
             loadTimer.Start()
         End Sub
 
         Public Sub GoForward()
+            Dim [next] = forwardList.Pop()
             backList.Push(_source)
-            _source = forwardList.Pop()
+            _source = [next]
             loadTimer.Start()
         End Sub
 
@@ -110,7 +113,8 @@ Namespace Awesomium.Windows.Forms
                 If titleMatch.Success Then _Title = Net.WebUtility.HtmlDecode(titleMatch.Groups(1).Value.Trim())
                 For Each link As Match In Regex.Matches(html, "<a\s([^>]*)>(.*?)</a>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
                     Dim href = Regex.Match(link.Groups(1).Value, "href\s*=\s*[""']([^""']*)", RegexOptions.IgnoreCase)
-                    If href.Success Then links.Add((PlainText(link.Groups(2).Value), New Uri(address, href.Groups(1).Value), Regex.IsMatch(link.Groups(1).Value, "target\s*=\s*[""']_blank", RegexOptions.IgnoreCase), RectangleF.Empty))
+                    Dim target As Uri = Nothing
+                    If href.Success AndAlso Uri.TryCreate(address, href.Groups(1).Value, target) Then links.Add((PlainText(link.Groups(2).Value), target, Regex.IsMatch(link.Groups(1).Value, "target\s*=\s*[""']_blank", RegexOptions.IgnoreCase), RectangleF.Empty))
                 Next
                 pageText = PlainText(Regex.Replace(html, "<head.*?</head>|<a\s.*?</a>", " ", RegexOptions.IgnoreCase Or RegexOptions.Singleline))
             End If
