@@ -31,10 +31,10 @@ Module Helpers
         Dim answer As New Timer With {.Interval = 200}
         AddHandler answer.Tick, Sub()
                                     For Each box In Application.OpenForms.Cast(Of Form).ToList
-                                        If box.GetType().Name = "MessageBoxForm" Then
+                                        If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible Then
                                             answer.Stop()
                                             text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
-                                            box.DialogResult = result
+                                            CType(box.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), Button()).First(Function(b) b IsNot Nothing AndAlso b.Text = result.ToString).PerformClick()
                                         End If
                                     Next
                                 End Sub

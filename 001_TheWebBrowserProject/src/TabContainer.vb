@@ -1,6 +1,6 @@
 ''' <summary>
-''' The tab strip, with a NewTabButton at its end, and the page area. Every page stays docked in
-''' the page area; selecting a tab brings its page to the front.
+''' The tab strip, with a NewTabButton at its end, and the page area. Every page is docked in the
+''' page area, and only the selected tab's page is visible.
 ''' </summary>
 Public Class TabContainer
     Inherits UserControl
@@ -30,13 +30,15 @@ Public Class TabContainer
         Pages.Controls.Add(page)
         Strip.Controls.Add(newTab)
         Strip.Controls.SetChildIndex(newTab, Strip.Controls.Count - 2)
-        If selectIt Or selectedTab Is Nothing Then SelectTab(newTab) Else page.SendToBack()
+        If selectIt Or selectedTab Is Nothing Then SelectTab(newTab) Else page.Visible = False
         Return newTab
     End Function
 
     Public Sub SelectTab(ByVal tab As Tab)
         selectedTab = tab
-        tab.associatedInstance.BringToFront()
+        For Each other In TabCollection
+            other.associatedInstance.Visible = other Is tab
+        Next
         Strip.Refresh()
     End Sub
 
