@@ -25,22 +25,38 @@ Module Helpers
         Raise(timer, "OnTick", EventArgs.Empty)
     End Sub
 
+    ''' <summary>Runs the action; the first new window it shows is handed to the answer.</summary>
+    Public Sub AnswerDialog(ByVal answer As Action(Of Form), ByVal action As Action)
+        Dim before = Application.OpenForms.Cast(Of Form).ToList
+        Dim answerer As New Timer With {.Interval = 200}
+        AddHandler answerer.Tick, Sub()
+                                      Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And Not before.Contains(f))
+                                      If dialog IsNot Nothing Then
+                                          answerer.Stop()
+                                          answer(dialog)
+                                      End If
+                                  End Sub
+        answerer.Start()
+        action()
+        answerer.Dispose()
+    End Sub
+
+    ''' <summary>The controls of a window, its own and theirs.</summary>
+    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    Public Sub ClickButton(ByVal dialog As Form, ByVal text As String)
+        AllControls(dialog).OfType(Of Button).First(Function(b) b.Text = text).PerformClick()
+    End Sub
+
     ''' <summary>Answers the next message box with the result, and gives back its text.</summary>
     Public Function AnswerMessageBox(ByVal result As DialogResult, ByVal action As Action) As String
         Dim text = ""
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick, Sub()
-                                    For Each box In Application.OpenForms.Cast(Of Form).ToList
-                                        If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible Then
-                                            answer.Stop()
-                                            text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
-                                            CType(box.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), Button()).First(Function(b) b IsNot Nothing AndAlso b.Text = result.ToString).PerformClick()
-                                        End If
-                                    Next
-                                End Sub
-        answer.Start()
-        action()
-        answer.Dispose()
+        AnswerDialog(Sub(box)
+                         text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
+                         ClickButton(box, result.ToString)
+                     End Sub, action)
         Return text
     End Function
 

@@ -373,31 +373,37 @@ Partial Public Class BrowserApplication
         'FacebookToolStripMenuItem
         '
         Me.FacebookToolStripMenuItem.Name = "FacebookToolStripMenuItem"
+        Me.FacebookToolStripMenuItem.Tag = "fb"
         Me.FacebookToolStripMenuItem.Text = "Share on Facebook"
         '
         'GooglePlusToolStripMenuItem
         '
         Me.GooglePlusToolStripMenuItem.Name = "GooglePlusToolStripMenuItem"
+        Me.GooglePlusToolStripMenuItem.Tag = "g"
         Me.GooglePlusToolStripMenuItem.Text = "Share on Google Plus"
         '
         'TwitterToolStripMenuItem
         '
         Me.TwitterToolStripMenuItem.Name = "TwitterToolStripMenuItem"
+        Me.TwitterToolStripMenuItem.Tag = "tweet"
         Me.TwitterToolStripMenuItem.Text = "Tweet this page"
         '
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Tag = "fbw"
         Me.ToolStripMenuItem10.Text = "Post on my Facebook wall"
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Tag = "tweets"
         Me.ToolStripMenuItem11.Text = "Tweet the selected text"
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Tag = "sheet"
         Me.ToolStripMenuItem12.Text = "Write a tweet"
         '
         'ToolsToolStripMenuItem
