@@ -54,8 +54,10 @@ Public Class SetupTests
     <Fact>
     Public Sub InstallWritesProgramDataShortcutAndUninstallKey()
         Install()
-        Assert.True(File.Exists(Path.Combine(instdir, "Zaltalia Super Web.exe")))
-        Assert.True(File.Exists(Path.Combine(instdir, "Awesomium.Windows.Forms.dll")))
+        ' The program and its stand-ins are the browser's own build, not placeholders.
+        For Each built In {GetType(The_Web_Browser_Project.MainApplication), GetType(Awesomium.Windows.Forms.WebControl), GetType(Awesomium.Core.FrameEventArgs), GetType(AutocompleteMenuNS.AutocompleteMenu)}
+            Assert.Equal(File.ReadAllBytes(built.Assembly.Location), File.ReadAllBytes(Path.Combine(instdir, Path.GetFileName(built.Assembly.Location))))
+        Next
         Assert.Contains("<name>Awesomium.Core</name>", File.ReadAllText(Path.Combine(instdir, "Awesomium.Core.xml")))
         For Each name In {"dls_name", "dls_url", "dls_size", "dls_path", "dls_started"}
             Assert.Equal("", File.ReadAllText(Path.Combine(data, name & ".ini")))
