@@ -12,7 +12,9 @@ Public Class MainApplication
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Stop()
+        ' A browser tab's preview is its page view.
         Dim page = previewTab.associatedInstance
+        If TypeOf page Is BrowserApplication Then page = DirectCast(page, BrowserApplication).getGWBHook
         Dim snapshot As New Bitmap(page.Width, page.Height)
         page.DrawToBitmap(snapshot, page.ClientRectangle)
         PictureBox1.Image = snapshot
