@@ -67,6 +67,7 @@ Partial Public Class BrowserApplication
     Private Sub WebControl_LoadingFrameFailed(ByVal sender As Object, ByVal e As LoadingFrameFailedEventArgs) Handles WebControl.LoadingFrameFailed
         StatusText1.Text = "Super Web could not open " & e.Url.ToString
     End Sub
+
     ''' <summary>The find bar's colours, as NewTabButton keeps its own: idle until the pointer enters.</summary>
     Private findTopColour As Color = ColorTranslator.FromHtml(UserSettings.bgTabHex1)
     Private findBottomColour As Color = ColorTranslator.FromHtml(UserSettings.bgTabHex2)
