@@ -58,6 +58,14 @@ Public Class SetupTests
         For Each built In {GetType(The_Web_Browser_Project.MainApplication), GetType(Awesomium.Windows.Forms.WebControl), GetType(Awesomium.Core.FrameEventArgs), GetType(AutocompleteMenuNS.AutocompleteMenu)}
             Assert.Equal(File.ReadAllBytes(built.Assembly.Location), File.ReadAllBytes(Path.Combine(instdir, Path.GetFileName(built.Assembly.Location))))
         Next
+        ' Whatever the installed browser loads, its resources' reader included, is beside it or in the framework.
+        Dim installed = Reflection.Assembly.ReflectionOnlyLoadFrom(Path.Combine(instdir, "Zaltalia Super Web.exe"))
+        For Each needed In installed.GetReferencedAssemblies()
+            Assert.True(needed.Name = "mscorlib" OrElse File.Exists(Path.Combine(instdir, needed.Name & ".dll")) OrElse Reflection.Assembly.ReflectionOnlyLoad(needed.FullName).GlobalAssemblyCache, needed.Name)
+        Next
+        For Each name In installed.GetManifestResourceNames()
+            Assert.NotEmpty(New Resources.ResourceReader(installed.GetManifestResourceStream(name)).Cast(Of DictionaryEntry))
+        Next
         Assert.Contains("<name>Awesomium.Core</name>", File.ReadAllText(Path.Combine(instdir, "Awesomium.Core.xml")))
         For Each name In {"dls_name", "dls_url", "dls_size", "dls_path", "dls_started"}
             Assert.Equal("", File.ReadAllText(Path.Combine(data, name & ".ini")))
@@ -70,7 +78,7 @@ Public Class SetupTests
         Assert.EndsWith(vbCrLf & "7=", File.ReadAllText(Path.Combine(data, "topSites_names.ini")))
         Assert.Contains("<title>New Tab</title>", File.ReadAllText(Path.Combine(data, "new_tab.html")))
         Assert.Contains("<title>Browsing in Private Mode</title>", File.ReadAllText(Path.Combine(data, "private_mode_browsing.html")))
-        Assert.Contains("Exec=mono """ & instdir & "/Zaltalia Super Web.exe""", File.ReadAllText(Path.Combine(profile, "Desktop", "Zaltalia Super Web.lnk")))
+        Assert.Contains("Exec=env MONO_IOMAP=all mono """ & instdir & "/Zaltalia Super Web.exe""", File.ReadAllText(Path.Combine(profile, "Desktop", "Zaltalia Super Web.lnk")))
         Assert.Equal("16.5.0", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "DisplayVersion", Nothing))
     End Sub
 

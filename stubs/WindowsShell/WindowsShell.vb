@@ -22,7 +22,8 @@ Public Class WshShell
 End Class
 
 ''' <summary>
-''' Save writes the shortcut as a desktop entry, this desktop's kind of shortcut file.
+''' Save writes the shortcut as a desktop entry, this desktop's kind of shortcut file. Its program
+''' runs with MONO_IOMAP=all, so that the browser's backslash paths find their files.
 ''' </summary>
 Public Class WshShortcut
     Public FullName, TargetPath, IconLocation As String
@@ -31,7 +32,7 @@ Public Class WshShortcut
     Public Sub Save()
         File.WriteAllText(FullName, "[Desktop Entry]" & vbLf & "Type=Application" & vbLf &
                           "Name=" & Path.GetFileNameWithoutExtension(FullName.Replace("\", "/")) & vbLf &
-                          "Exec=mono """ & TargetPath.Replace("\", "/") & """" & vbLf & "Icon=" & IconLocation.Replace("\", "/") & vbLf)
+                          "Exec=env MONO_IOMAP=all mono """ & TargetPath.Replace("\", "/") & """" & vbLf & "Icon=" & IconLocation.Replace("\", "/") & vbLf)
     End Sub
 End Class
 
