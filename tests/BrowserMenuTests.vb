@@ -144,6 +144,11 @@ Public Class BrowserMenuTests
 
     <Fact>
     Public Sub SettingsThemesAndResetAreSaved()
+        ' With no settings file yet, a save writes out the settings left at their defaults too.
+        For Each saved In Directory.GetFiles(profile, "user.config", SearchOption.AllDirectories)
+            File.Delete(saved)
+        Next
+        Browser.My.Settings.Reload()
         AnswerDialog(Sub(box)
                          AllControls(box).OfType(Of PropertyGrid).Single.SelectedObject.srchEngine = "ask"
                          box.Close()
@@ -151,6 +156,7 @@ Public Class BrowserMenuTests
         AnswerDialog(Sub(box) ClickButton(box, "OK"), Sub() page.ThemesToolStripMenuItem.PerformClick())
         Browser.My.Settings.Reload()
         Assert.Equal("ask", Browser.UserSettings.srchEngine)
+        Assert.Equal("http://www.google.com", Browser.UserSettings.homePage)
         Assert.Equal(Color.Black, ColorTranslator.FromHtml(Browser.UserSettings.bgTabHex1))
         AnswerMessageBox(DialogResult.Cancel, Sub() page.ResetSuperWebToolStripMenuItem.PerformClick())
         Assert.Equal("ask", Browser.UserSettings.srchEngine)
