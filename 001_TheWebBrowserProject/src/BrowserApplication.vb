@@ -116,6 +116,7 @@ Partial Public Class BrowserApplication
         'Panel3
         '
         Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(251, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(251, Byte), Integer))
+        Me.Panel3.ContextMenuStrip = Me.ContextMenuStrip2
         Me.Panel3.Controls.Add(Me.WaterMarkTextBox1)
         Me.Panel3.Controls.Add(Me.Label2)
         Me.Panel3.Controls.Add(Me.ToolStrip1)
@@ -128,7 +129,6 @@ Partial Public Class BrowserApplication
         'WaterMarkTextBox1
         '
         Me.WaterMarkTextBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.WaterMarkTextBox1.ContextMenuStrip = Me.ContextMenuStrip2
         Me.WaterMarkTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.WaterMarkTextBox1.Font = New System.Drawing.Font("Segoe UI", 9.75!)
         Me.WaterMarkTextBox1.Multiline = False
@@ -149,6 +149,7 @@ Partial Public Class BrowserApplication
         'ToolStrip1
         '
         Me.ToolStrip1.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStrip1.ContextMenuStrip = Me.ContextMenuStrip2
         Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.Right
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem13})
