@@ -66,16 +66,23 @@ Public Class BrowserTests
 
     <Fact>
     Public Sub AddressBarOpensLocalFileAndRecordsVisitUnlessPrivate()
-        Dim file = LocalPage("Local Page", "Hello")
+        ' A typed path with a space in it is read as a search term, so this one has none.
+        Dim file = Path.Combine(Path.GetTempPath, "Local_Page.html")
+        IO.File.Copy(LocalPage("Local Page", "Hello"), file, True)
         Page(0).WaterMarkTextBox1.Text = file
         Raise(Page(0).WaterMarkTextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Pump(Function() Tabs(0).TabTitle = "Local Page")
         Assert.Equal(New Uri(file).ToString, Page(0).WaterMarkTextBox1.Text)
         Assert.Equal("Local Page", Browser.TWBPHistory.HistoryCollection.Last.Name)
+        Page(0).WaterMarkTextBox1.Text = "honey bees"
+        Raise(Page(0).WaterMarkTextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Pump(Function() Tabs(0).TabTitle = "http://www.google.com/search?q=honey bees")
+        Assert.Contains(Browser.TWBPHistory.HistoryCollection, Function(item) item.URL = "honey bees" And item.Name = "Search term: honey bees")
         Browser.UserSettings.privateMode = True
         Dim count = Browser.TWBPHistory.HistoryCollection.Length
-        Page(0).Navigate(LocalPage("Private Page", ""))
-        Pump(Function() Tabs(0).TabTitle = "Private Page")
+        Page(0).WaterMarkTextBox1.Text = "wasps"
+        Raise(Page(0).WaterMarkTextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Pump(Function() Tabs(0).TabTitle = "http://www.google.com/search?q=wasps")
         Assert.Equal(count, Browser.TWBPHistory.HistoryCollection.Length)
     End Sub
 

@@ -42,10 +42,18 @@ Partial Public Class BrowserApplication
         Navigate(firstPlaceToGoTo)
     End Sub
 
+    ''' <summary>Enter opens the text in this tab by History.Link_Click's rule: an address, or else a search term.</summary>
     Private Sub WaterMarkTextBox1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles WaterMarkTextBox1.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            Navigate(WaterMarkTextBox1.Text)
+            Dim typed As String = WaterMarkTextBox1.Text
+            Dim firstPart As String() = typed.Split(" ")
+            If typed.Contains(".") And Not typed.Contains(" ") And Not typed.Contains(" .") And Not typed.Contains(". ") Or firstPart(0).Contains(":/") Or firstPart(0).Contains(":\") Then
+                Navigate(typed)
+            Else
+                If Not UserSettings.privateMode Then TWBPHistory.AddHistoryItem(New TWBPHistoryItem(typed, "Search term: " & typed, TWBPHistory.returnTimeString))
+                Navigate(History.searchAddress(typed))
+            End If
         End If
     End Sub
 

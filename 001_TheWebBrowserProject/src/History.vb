@@ -200,17 +200,21 @@ Partial Public Class History
                 Call TWBPHistory.AddHistoryItem(New TWBPHistoryItem(sender.Text, "Search term: " & sender.Text, TWBPHistory.returnTimeString))
             End If
             'The user entered in a search term!
-            If UserSettings.srchEngine = "ggl" Then
-                MainApplication.TabContainer.AddTab("http://www.google.com/search?q=" & sender.Text, True)
-            ElseIf UserSettings.srchEngine = "yho" Then
-                MainApplication.TabContainer.AddTab("http://search.yahoo.com/search?p=" & sender.Text, True)
-            ElseIf UserSettings.srchEngine = "ask" Then
-                MainApplication.TabContainer.AddTab("http://www.ask.com/web?q=" & sender.Text, True)
-            Else
-                MainApplication.TabContainer.AddTab("http://www.bing.com/search?q=" & sender.Text, True)
-            End If
+            MainApplication.TabContainer.AddTab(searchAddress(sender.Text), True)
         End If
     End Sub
+    ''' <summary>The chosen search engine's address for a search term; the address bar searches with it too.</summary>
+    Public Shared Function searchAddress(ByVal term As String) As String
+        If UserSettings.srchEngine = "ggl" Then
+            Return "http://www.google.com/search?q=" & term
+        ElseIf UserSettings.srchEngine = "yho" Then
+            Return "http://search.yahoo.com/search?p=" & term
+        ElseIf UserSettings.srchEngine = "ask" Then
+            Return "http://www.ask.com/web?q=" & term
+        Else
+            Return "http://www.bing.com/search?q=" & term
+        End If
+    End Function
     Private Sub Panel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         ' drawEyeCandy is one flag shared by all rows, so only the panel being refreshed shows it.
         ' It is suppressed while initDone is False during a rebuild.
