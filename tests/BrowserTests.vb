@@ -115,8 +115,12 @@ Public Class BrowserTests
         Browser.TWBPHistory.AddHistoryItem(New Browser.TWBPHistoryItem("www.old.example", "Old", "Monday 14 December 2026,09:00"))
         Browser.TWBPHistory.AddHistoryItem(New Browser.TWBPHistoryItem("cats", "Search term: cats", "Tuesday 15 December 2026,10:00"))
         Dim list As New Browser.History
+        ' A visit recorded while the list is being built keeps the stored order, oldest first.
+        Dim visited = False
+        AddHandler list.Panel3.ControlAdded, Sub() If Not visited Then visited = True : Browser.TWBPHistory.AddHistoryItem(New Browser.TWBPHistoryItem("www.new.example", "New", "Tuesday 15 December 2026,11:00"))
         main.TabContainer.AddTab(list, True)
         Pump(Function() list.Panel3.Controls.Count = 4)
+        Assert.Equal({"www.old.example", "cats", "www.new.example"}, Browser.TWBPHistory.HistoryCollection.Select(Function(item) item.URL))
         Dim rows = list.Panel3.Controls.Cast(Of Control).ToList
         Assert.Equal("Tuesday 15 December 2026", rows(0).Text)
         Assert.Equal("Monday 14 December 2026", rows(2).Text)
@@ -132,6 +136,7 @@ Public Class BrowserTests
         Assert.Empty(Browser.TWBPHistory.HistoryCollection)
         Assert.True(list.bwd.Visible)
         Pump(Function() list.Panel3.Controls.Count = 0)
+        Assert.True(rows.All(Function(row) row.IsDisposed))
     End Sub
 
     <Fact>
@@ -172,15 +177,17 @@ Public Class BrowserTests
 
     <Fact>
     Public Sub ShareOpensTheAddressForEachNetworkAndGoesBackAndForward()
-        For Each share In {("fb", "https://www.facebook.com/sharer/sharer.php?u=http://page.example/"), ("g", "https://plus.google.com/share?url=http://page.example/"), ("tweet", "https://twitter.com/intent/tweet?text=Page - http://page.example/"), ("sheet", "https://twitter.com/intent/tweet?text=")}
+        ' The address with its whole query string is one encoded value.
+        Dim page = "http%3A%2F%2Fpage.example%2F%3Fa%3D1%26b%3D2"
+        For Each share In {("fb", "https://www.facebook.com/sharer/sharer.php?u=" & page), ("g", "https://plus.google.com/share?url=" & page), ("tweet", "https://twitter.com/intent/tweet?text=Page+-+" & page), ("sheet", "https://twitter.com/intent/tweet?text="), ("fbw", "https://www.facebook.com/dialog/feed?_path=feed&app_id=YOUR_APP_ID&client_id=YOUR_APP_ID&redirect_uri=http://www.zaltalia.example%2Ffbpost_reply.php&display=popup&from_login=1&name=Page&link=" & page)}
             Browser.My.Settings.soc = share.Item1
             Browser.My.Settings.curtit = "Page"
-            Browser.My.Settings.cururl = "http://page.example/"
+            Browser.My.Settings.cururl = "http://page.example/?a=1&b=2"
             Dim window As New Browser.social
             window.Show()
             Dim view = window.Controls.OfType(Of WebControl).Single
             Pump(Function() view.Title <> "")
-            Assert.Equal(New Uri(share.Item2), view.Source)
+            Assert.Equal(share.Item2, view.Source.AbsoluteUri)
             window.GooglePlusToolStripMenuItem.PerformClick()
             Pump(Function() view.Title.StartsWith("https://plus.google.com/"))
             window.ToolStripButton1.PerformClick()
@@ -193,7 +200,7 @@ Public Class BrowserTests
 
     <Fact>
     Public Sub TranslateShowsTranslationOrAsksForALanguage()
-        Browser.My.Settings.cururl = "http://page.example/"
+        Browser.My.Settings.cururl = "http://page.example/?a=1&b=2"
         Dim dialog As New Browser.trans
         dialog.Show()
         Assert.Contains("Please select a language", AnswerMessageBox(DialogResult.OK, Sub() dialog.Button3.PerformClick()))
@@ -202,7 +209,7 @@ Public Class BrowserTests
         dialog.Button3.PerformClick()
         Assert.True(dialog.IsDisposed)
         Assert.True(Browser.My.MyProject.Forms.trawin.Visible)
-        Assert.Equal("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=fr&u=http://page.example/", Browser.My.MyProject.Forms.trawin.WebBrowser1.Url.ToString)
+        Assert.Equal("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=fr&u=http%3A%2F%2Fpage.example%2F%3Fa%3D1%26b%3D2", Browser.My.MyProject.Forms.trawin.WebBrowser1.Url.AbsoluteUri)
     End Sub
 
     <Fact>

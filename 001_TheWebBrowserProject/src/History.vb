@@ -19,6 +19,7 @@ Partial Public Class History
     Private pixels As Integer = 0
     Private scrollPixels As Integer = 0
     Dim drawEyeCandy As Boolean = False
+    Dim eyeCandyPanel As Object = Nothing
     Private originalLocations() As Point
     Private origLocsCounter As Integer = 0
     Dim initDone As Boolean = True
@@ -27,15 +28,18 @@ Partial Public Class History
     Dim isRefreshing As Boolean = False
     Dim isScrolling As Boolean = False
     Dim isIniting As Boolean = True
+    Dim refreshAgain As Boolean = False
     Private Sub RefreshItems()
         ' isIniting is cleared only after InitializeComponent, so Resize events raised while the
-        ' designer sets sizes do not build the list. isRefreshing blocks a second rebuild,
-        ' including one re-entered through DoEvents.
+        ' designer sets sizes do not build the list. isRefreshing holds back a second rebuild,
+        ' including one re-entered through DoEvents, until the running one ends.
         If isRefreshing = False And isIniting = False Then
             isRefreshing = True
             Dim newRefreshItemsThread As New Threading.Thread(AddressOf RefreshItemsThread)
             newRefreshItemsThread.Priority = Threading.ThreadPriority.Highest
             newRefreshItemsThread.Start()
+        ElseIf isRefreshing Then
+            refreshAgain = True
         End If
     End Sub
     Private Sub RefreshItemsThread()
@@ -45,7 +49,7 @@ Partial Public Class History
             Me.Invoke(New MethodInvoker(AddressOf RefreshItemsThread))
         Else
             initDone = False
-            For Each control As Control In Panel3.Controls
+            For Each control As Control In Panel3.Controls.Cast(Of Control).ToArray()
                 control.Dispose()
             Next
             Panel3.Controls.Clear()
@@ -55,10 +59,9 @@ Partial Public Class History
 
             currentTimeString = ""
             origLocsCounter = 0
-            ' The shared collection is reversed only to list it newest first, and reversed back at
-            ' 258; the two calls must stay paired.
-            Array.Reverse(TWBPHistory.HistoryCollection)
-            For Each itm As TWBPHistoryItem In TWBPHistory.HistoryCollection
+            ' A reversed copy lists the items newest first; the shared collection keeps its order
+            ' while handlers that run mid-rebuild add to it or clear it.
+            For Each itm As TWBPHistoryItem In TWBPHistory.HistoryCollection.Reverse().ToArray()
                 ' The text before the first comma in Time is the day, and each change of it starts
                 ' a new header. Option Compare Text makes this comparison case-insensitive.
                 If itm.Time.Split(",").GetValue(0) <> currentTimeString Then
@@ -71,10 +74,13 @@ Partial Public Class History
                 Application.DoEvents()
             Next
             calcScrollerSize()
-            Array.Reverse(TWBPHistory.HistoryCollection)
             initDone = True
 
             isRefreshing = False
+            If refreshAgain Then
+                refreshAgain = False
+                RefreshItems()
+            End If
         End If
     End Sub
 
@@ -107,13 +113,14 @@ Partial Public Class History
         'Create the time label
         Dim itmTime As New System.Windows.Forms.Label
         itmTime.AutoSize = True
+        itmTime.Name = "itmTime"
         ' The text after the first comma is the time. If there is no comma, this throws, and On
         ' Error Resume Next leaves the time blank.
         itmTime.Text = itm.Time.Split(",").GetValue(1)
         itmTime.Font = New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel, 0)
         itmTime.ForeColor = Color.Gray
         itmTime.BackColor = Color.Transparent
-        itmTime.Location = New Point(0, (itmTime.Height - hsItemBackground.Height) \ 2)
+        itmTime.Location = New Point(0, (hsItemBackground.Height - itmTime.Height) \ 2)
         AddHandler itmTime.MouseEnter, AddressOf DrawEyeCandyLabel_Over
         AddHandler itmTime.MouseLeave, AddressOf DrawEyeCandyLabel_Out
         hsItemBackground.Controls.Add(itmTime)
@@ -122,6 +129,7 @@ Partial Public Class History
         'Create the Link
         Dim itmLink As New System.Windows.Forms.Label
         itmLink.AutoSize = True
+        itmLink.Name = "itmLink"
         itmLink.Text = itm.URL
         itmLink.Font = New Font("Segoe UI", 12, FontStyle.Underline, GraphicsUnit.Pixel, 0)
         itmLink.ForeColor = Color.Blue
@@ -216,15 +224,16 @@ Partial Public Class History
         End If
     End Function
     Private Sub Panel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
-        ' drawEyeCandy is one flag shared by all rows, so only the panel being refreshed shows it.
-        ' It is suppressed while initDone is False during a rebuild.
-        If drawEyeCandy And initDone Then
+        ' Only the row under the mouse, eyeCandyPanel, is highlighted. It is suppressed while
+        ' initDone is False during a rebuild.
+        If drawEyeCandy And initDone And sender Is eyeCandyPanel Then
             MainApplication.drawGradient(e.Graphics, sender, ColorTranslator.FromHtml(UserSettings.tabHex1), ColorTranslator.FromHtml(UserSettings.tabHex2))
             MainApplication.drawElementBorder(e.Graphics, sender, True, True, True, True)
         End If
     End Sub
     Private Sub Panel_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         drawEyeCandy = True
+        eyeCandyPanel = sender
         sender.Refresh()
 
     End Sub
@@ -248,14 +257,13 @@ Partial Public Class History
         History_Resize(Me, New System.EventArgs)
     End Sub
     Private Sub AlignItemTitleToRight(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Item(0) and Item(1) are positions in the panel's Controls order. BringToFront at 330
-        ' moves the title to index 0, so reordering those calls changes which labels are measured
-        ' here.
-        sender.Location = New Point(CType(sender.Parent, Panel).Width - sender.Width, CType(sender.Parent, Panel).Controls.Item(0).Location.Y)
+        ' The time and link labels are found by name, since BringToFront moves the title to the
+        ' front of the panel's Controls order.
+        sender.Location = New Point(CType(sender.Parent, Panel).Width - sender.Width, CType(sender.Parent, Panel).Controls.Item("itmTime").Location.Y)
 
-        If CType(sender.Parent, Panel).Controls.Item(1).Location.X + CType(sender.Parent, Panel).Controls.Item(1).Width >= sender.Location.X Then
+        If CType(sender.Parent, Panel).Controls.Item("itmLink").Location.X + CType(sender.Parent, Panel).Controls.Item("itmLink").Width >= sender.Location.X Then
             'the width of the title is too big! let's try to compress everything from the left to fit it in
-            sender.Location = New Point(CType(sender.Parent, Panel).Controls.Item(1).Location.X + CType(sender.Parent, Panel).Controls.Item(1).Width + 5, sender.Location.Y)
+            sender.Location = New Point(CType(sender.Parent, Panel).Controls.Item("itmLink").Location.X + CType(sender.Parent, Panel).Controls.Item("itmLink").Width + 5, sender.Location.Y)
         End If
 
     End Sub

@@ -33,7 +33,7 @@ Public Class MainApplication
 
     ''' <summary>Draws a one-pixel border in the theme's colour on the sides asked for.</summary>
     Public Sub drawElementBorder(ByVal g As Graphics, ByVal control As Control, ByVal left As Boolean, ByVal right As Boolean, ByVal top As Boolean, ByVal bottom As Boolean)
-        Using pen As New Pen(Color.FromName(UserSettings.bgHex1))
+        Using pen As New Pen(ColorTranslator.FromHtml(UserSettings.bgHex1))
             If left Then g.DrawLine(pen, 0, 0, 0, control.Height - 1)
             If right Then g.DrawLine(pen, control.Width - 1, 0, control.Width - 1, control.Height - 1)
             If top Then g.DrawLine(pen, 0, 0, control.Width - 1, 0)

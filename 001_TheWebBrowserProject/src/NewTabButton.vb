@@ -116,10 +116,10 @@ Public Class NewTabButton
     Private Sub LeftBorder_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles LeftBorder.Paint
         ' The borders reread the theme colour on every LeftBorder repaint, so a settings change
         ' shows on the next paint.
-        Me.BottomBorder.BackColor = Drawing.Color.FromName(UserSettings.bgHex1)
-        Me.TopBorder.BackColor = Drawing.Color.FromName(UserSettings.bgHex1)
-        Me.LeftBorder.BackColor = Drawing.Color.FromName(UserSettings.bgHex1)
-        Me.RightBorder.BackColor = Drawing.Color.FromName(UserSettings.bgHex1)
+        Me.BottomBorder.BackColor = ColorTranslator.FromHtml(UserSettings.bgHex1)
+        Me.TopBorder.BackColor = ColorTranslator.FromHtml(UserSettings.bgHex1)
+        Me.LeftBorder.BackColor = ColorTranslator.FromHtml(UserSettings.bgHex1)
+        Me.RightBorder.BackColor = ColorTranslator.FromHtml(UserSettings.bgHex1)
     End Sub
 
     Private Sub RightBorder_Paint_1(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles RightBorder.Paint

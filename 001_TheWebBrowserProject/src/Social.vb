@@ -18,20 +18,20 @@ Public Class social
         ' The notice stays hidden until the first frame starts loading.
         Label2.Visible = False
         If My.Settings.soc = "fbw" Then
-            Navigate("https://www.facebook.com/dialog/feed?_path=feed&app_id=YOUR_APP_ID&client_id=YOUR_APP_ID&redirect_uri=http://www.zaltalia.example%2Ffbpost_reply.php&display=popup&from_login=1" + My.Settings.curtit + " - " + My.Settings.cururl)
+            Navigate("https://www.facebook.com/dialog/feed?_path=feed&app_id=YOUR_APP_ID&client_id=YOUR_APP_ID&redirect_uri=http://www.zaltalia.example%2Ffbpost_reply.php&display=popup&from_login=1&name=" + System.Net.WebUtility.UrlEncode(My.Settings.curtit) + "&link=" + System.Net.WebUtility.UrlEncode(My.Settings.cururl))
         End If
         If My.Settings.soc = "tweets" Then
             ' This shares the selected text instead of the page title and address.
-            Navigate("https://twitter.com/intent/tweet?text=" + MainApplication.selectionText)
+            Navigate("https://twitter.com/intent/tweet?text=" + System.Net.WebUtility.UrlEncode(MainApplication.selectionText))
         End If
         If My.Settings.soc = "fb" Then
-            Navigate("https://www.facebook.com/sharer/sharer.php?u=" + My.Settings.cururl)
+            Navigate("https://www.facebook.com/sharer/sharer.php?u=" + System.Net.WebUtility.UrlEncode(My.Settings.cururl))
         End If
         If My.Settings.soc = "g" Then
-            Navigate("https://plus.google.com/share?url=" + My.Settings.cururl)
+            Navigate("https://plus.google.com/share?url=" + System.Net.WebUtility.UrlEncode(My.Settings.cururl))
         End If
         If My.Settings.soc = "tweet" Then
-            Navigate("https://twitter.com/intent/tweet?text=" + My.Settings.curtit + " - " + My.Settings.cururl)
+            Navigate("https://twitter.com/intent/tweet?text=" + System.Net.WebUtility.UrlEncode(My.Settings.curtit + " - " + My.Settings.cururl))
         End If
         If My.Settings.soc = "sheet" Then
             Navigate("https://twitter.com/intent/tweet?text=")
@@ -88,14 +88,14 @@ Public Class social
     ''' The menu items load into the same control, so Back returns to the previous network's page.
     ''' </summary>
     Private Sub FacebookToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FacebookToolStripMenuItem.Click
-        Navigate("https://www.facebook.com/sharer/sharer.php?u=" + My.Settings.cururl)
+        Navigate("https://www.facebook.com/sharer/sharer.php?u=" + System.Net.WebUtility.UrlEncode(My.Settings.cururl))
     End Sub
 
     Private Sub GooglePlusToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GooglePlusToolStripMenuItem.Click
-        Navigate("https://plus.google.com/share?url=" + My.Settings.cururl)
+        Navigate("https://plus.google.com/share?url=" + System.Net.WebUtility.UrlEncode(My.Settings.cururl))
     End Sub
 
     Private Sub TwitterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TwitterToolStripMenuItem.Click
-        Navigate("https://twitter.com/intent/tweet?text=" + My.Settings.curtit + " - " + My.Settings.cururl)
+        Navigate("https://twitter.com/intent/tweet?text=" + System.Net.WebUtility.UrlEncode(My.Settings.curtit + " - " + My.Settings.cururl))
     End Sub
 End Class

@@ -72,7 +72,9 @@ Public Class TopSites
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        ' Setting the index raises this event again, which fills the fields for item 0.
+        ' Setting the index raises this event again, which fills the fields for item 0. A list that
+        ' refreshItems has just cleared has no item 0 yet.
+        If ListBox1.Items.Count = 0 Then Exit Sub
         If ListBox1.SelectedIndex = -1 Then ListBox1.SelectedIndex = 0
 
         TextBox1.Text = data_Array(ListBox1.SelectedIndex)
@@ -87,15 +89,17 @@ Public Class TopSites
     End Sub
 
     Public thePic As Bitmap
+    ' The slot and fields as they were when Save was clicked.
+    Private saveIndex As Integer, saveAddress, saveName As String
 
     Private Sub finishSaving()
         ' A failing step, such as the picture save, is skipped and the rest still run.
         On Error Resume Next
         ' The thumbnail is named by the zero-based slot, e.g. "Top site #4" is saved as "3.jpg". The
         ' path uses forward slashes, as NewTabButton's do, since the picture is saved by native code.
-        thePic.Save(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) & "/Super Web/" & ListBox1.SelectedIndex.ToString & ".jpg")
-        data_Array(ListBox1.SelectedIndex) = TextBox1.Text
-        data_names_Array(ListBox1.SelectedIndex) = TextBox2.Text
+        thePic.Save(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) & "/Super Web/" & saveIndex.ToString & ".jpg")
+        data_Array(saveIndex) = saveAddress
+        data_names_Array(saveIndex) = saveName
         ' Must write before refreshing, since refreshItems rereads the files.
         dumpArraysToFiles()
         refreshItems()
@@ -126,8 +130,11 @@ Public Class TopSites
             Exit Sub
         End If
 
-        ' finishSaving reads the selection and text boxes when gotPic is raised, not when Save was
-        ' clicked.
+        ' finishSaving saves what was selected and typed when Save was clicked, even if the user
+        ' has moved on by the time gotPic is raised.
+        saveIndex = ListBox1.SelectedIndex
+        saveAddress = TextBox1.Text
+        saveName = TextBox2.Text
         Dim tmp As New TopSitesSave(TextBox1.Text)
         AddHandler tmp.gotPic, AddressOf finishSaving
         tmp.Show()

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The user's choices, kept in My.Settings. The colours are HTML colours, but bgHex1 is a colour
-''' name, since NewTabButton reads it with Color.FromName.
+''' The user's choices, kept in My.Settings. The colours are HTML colours: a hex string such as
+''' "#C0C0C0" or a colour name such as bgHex1's "Silver".
 ''' </summary>
 Public Module UserSettings
     Public Property privateMode As Boolean

@@ -36,9 +36,9 @@ Public Class trans
             End If
             ' sl=auto leaves source-language detection to the service, hl=en sets the service's
             ' own interface language, and tl is the target. For example, "Arabic" gives tl=ar.
-            ' My.Settings.cururl is appended last, after u=, so whatever that setting holds is the
-            ' address sent for translation.
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ar&u=" & My.Settings.cururl)
+            ' My.Settings.cururl is encoded and appended last, after u=, so whatever that setting
+            ' holds, query string included, is the address sent for translation.
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ar&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             ' The dialog closes only after navigation has been started in trawin.
             Me.Close()
         End If
@@ -51,7 +51,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=bg&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=bg&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -65,7 +65,7 @@ Public Class trans
             End If
             ' The two Chinese entries differ only in region: Simplified uses tl=zh-CN and
             ' Traditional uses tl=zh-TW.
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=zh-CN&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=zh-CN&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -77,7 +77,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=zh-TW&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=zh-TW&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -89,7 +89,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=hr&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=hr&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -101,7 +101,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=cs&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=cs&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -113,7 +113,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=da&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=da&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -125,7 +125,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=nl&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=nl&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -137,7 +137,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=en&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=en&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -149,7 +149,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=fr&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=fr&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -164,7 +164,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=fi&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=fi&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -176,7 +176,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=de&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=de&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -188,7 +188,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=el&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=el&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -200,7 +200,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=hi&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=hi&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -212,7 +212,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=it&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=it&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -224,7 +224,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ja&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ja&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -236,7 +236,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ko&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ko&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -248,7 +248,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=no&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=no&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -260,7 +260,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=pl&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=pl&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -272,7 +272,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=pt&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=pt&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -284,7 +284,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ro&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ro&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -296,7 +296,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ru&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=ru&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -308,7 +308,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=es&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=es&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 
@@ -320,7 +320,7 @@ Public Class trans
             Else
                 trawin.Visible = True
             End If
-            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=sv&u=" & My.Settings.cururl)
+            trawin.WebBrowser1.Navigate("http://www.google.com/translate?hl=en&ie=UTF8&sl=auto&tl=sv&u=" & System.Net.WebUtility.UrlEncode(My.Settings.cururl))
             Me.Close()
         End If
 

@@ -76,6 +76,8 @@ Friend Class WaterMarkTextBox : Inherits RichTextBox
         waterBrush = New SolidBrush(Me.WaterMarkColor)
 
         args.Graphics.DrawString(If(Me.waterMarkTextEnabled, Me.WaterMarkText, Me.Text), font, waterBrush, New PointF(1, 1))
+        font.Dispose()
+        waterBrush.Dispose()
 
         MyBase.OnPaint(args)
     End Sub
