@@ -93,12 +93,15 @@ Public Class SetupTests
     End Sub
 
     <Fact>
-    Public Sub FailingProgramCopyIsSkippedAndTheRestIsDone()
+    Public Sub FailingProgramCopyIsReportedAndSetupDoesNotFinish()
         ' A file where the program folder should be makes the copies fail.
         File.WriteAllText(instdir, "")
-        Install()
-        Assert.True(File.Exists(Path.Combine(data, "history.ini")))
-        Assert.True(File.Exists(Path.Combine(profile, "Desktop", "Zaltalia Super Web.lnk")))
-        Assert.True(Setup.My.MyProject.Forms.Form4.Visible)
+        Dim page = Setup.My.MyProject.Forms.Form3
+        page.Show()
+        page.Button1.PerformClick()
+        Assert.StartsWith("Super Web could not be installed", AnswerMessageBox(DialogResult.OK, Sub() Tick(page.Timer1)))
+        Assert.False(page.Timer2.Enabled)
+        Assert.True(page.Button3.Visible)
+        Assert.False(Setup.My.MyProject.Forms.Form4.Visible)
     End Sub
 End Class

@@ -49,8 +49,8 @@ Public Class Form3
         Application.DoEvents()
         ProgressBar1.Value = 10
         info.Text = "Preparing Files"
-        ' An exception here skips the remaining copies in this block, and setup still goes on to
-        ' the registry step.
+        ' An exception here skips the remaining copies in this block; setup reports it and stops,
+        ' with Cancel shown again to leave.
         Try
             My.Computer.FileSystem.CreateDirectory(instdir)
             My.Computer.FileSystem.WriteAllBytes(instdir + "\avcodec-53.dll", My.Resources.avcodec_53, False)
@@ -79,21 +79,23 @@ Public Class Form3
             info.Text = "Loading registry"
             ProgressBar1.Value = 45
         Catch ex As Exception
-
+            MsgBox("Super Web could not be installed: " & ex.Message, MsgBoxStyle.Critical)
+            Button3.Visible = True
+            Exit Sub
         End Try
 
         Try
             ' Writing under HKEY_LOCAL_MACHINE needs administrator rights. Without them, the
             ' uninstall entry is not written and setup continues. The key path must be the same in
             ' every SetValue below.
-            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web")
+            My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web").Close()
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "DisplayName", "Zaltalia Super Web")
             ' ",0" selects the first icon in the executable.
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "DisplayIcon", instdir + "\Zaltalia Super Web.exe,0")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "DisplayVersion", "16.5.0")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "HelpLink", "http://www.superweb.example/help")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "Publisher", "Zaltalia")
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "UninstallString", instdir + "\uninstall.exe")
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "UninstallString", """" + instdir + "\uninstall.exe""")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\Zaltalia Super Web", "URLInfoAbout", "http://www.superweb.example")
         Catch ex As Exception
         End Try
@@ -159,7 +161,7 @@ Public Class Form3
             ProgressBar1.Value = 89
         End If
         info.Text = "Creating shortcuts"
-        ProgressBar1.Value = 85
+        ProgressBar1.Value = 90
         Try
             wsh = CreateObject("WScript.Shell")
             DesktopPath = wsh.SpecialFolders("Desktop")
@@ -168,13 +170,13 @@ Public Class Form3
             MyShortcut.WindowStyle = 4
             MyShortcut.IconLocation = instdir + "\Zaltalia Super Web.exe,0"
             MyShortcut.Save()
-            If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\new_tab.html") = False Then
-                My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\new_tab.html", My.Resources.new_tab, False)
-            End If
-            ' Unlike new_tab.html, this page is overwritten on every install.
-            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\private_mode_browsing.html", My.Resources.private_mode_browsing, False)
         Catch ex As Exception
         End Try
+        If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\new_tab.html") = False Then
+            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\new_tab.html", My.Resources.new_tab, False)
+        End If
+        ' Unlike new_tab.html, this page is overwritten on every install.
+        My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.SpecialDirectories.MyDocuments) + "\Super Web\private_mode_browsing.html", My.Resources.private_mode_browsing, False)
         info.Text = "Finishing installation"
         ProgressBar1.Value = 95
         ShellApp = CreateObject("Shell.Application")
