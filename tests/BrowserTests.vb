@@ -76,7 +76,7 @@ Public Class BrowserTests
         Assert.Equal("Local Page", Browser.TWBPHistory.HistoryCollection.Last.Name)
         Page(0).WaterMarkTextBox1.Text = "honey bees"
         Raise(Page(0).WaterMarkTextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        Pump(Function() Tabs(0).TabTitle = "http://www.google.com/search?q=honey bees")
+        Pump(Function() Tabs(0).TabTitle = "http://www.google.com/search?q=honey+bees")
         Assert.Contains(Browser.TWBPHistory.HistoryCollection, Function(item) item.URL = "honey bees" And item.Name = "Search term: honey bees")
         Browser.UserSettings.privateMode = True
         Dim count = Browser.TWBPHistory.HistoryCollection.Length

@@ -214,13 +214,13 @@ Partial Public Class History
     ''' <summary>The chosen search engine's address for a search term; the address bar searches with it too.</summary>
     Public Shared Function searchAddress(ByVal term As String) As String
         If UserSettings.srchEngine = "ggl" Then
-            Return "http://www.google.com/search?q=" & term
+            Return "http://www.google.com/search?q=" & System.Net.WebUtility.UrlEncode(term)
         ElseIf UserSettings.srchEngine = "yho" Then
-            Return "http://search.yahoo.com/search?p=" & term
+            Return "http://search.yahoo.com/search?p=" & System.Net.WebUtility.UrlEncode(term)
         ElseIf UserSettings.srchEngine = "ask" Then
-            Return "http://www.ask.com/web?q=" & term
+            Return "http://www.ask.com/web?q=" & System.Net.WebUtility.UrlEncode(term)
         Else
-            Return "http://www.bing.com/search?q=" & term
+            Return "http://www.bing.com/search?q=" & System.Net.WebUtility.UrlEncode(term)
         End If
     End Function
     Private Sub Panel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
