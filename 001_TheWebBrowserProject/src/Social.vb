@@ -76,7 +76,7 @@ Public Class social
     Private Sub WebControl_LoadingFrameFailed(ByVal sender As System.Object, ByVal e As LoadingFrameFailedEventArgs) Handles WebControl.LoadingFrameFailed
         Label2.Visible = False
     End Sub
-    Private Sub Awesomium_Windows_Forms_WebControl_ShowCreatedWebView(ByVal sender As System.Object, ByVal e As ShowCreatedWebViewEventArgs) Handles WebControl.ShowCreatedWebView
+    Private Sub WebControl_ShowCreatedWebView(ByVal sender As System.Object, ByVal e As ShowCreatedWebViewEventArgs) Handles WebControl.ShowCreatedWebView
 
     End Sub
 
