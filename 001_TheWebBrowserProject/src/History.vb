@@ -169,10 +169,7 @@ Partial Public Class History
 #End Region
 #Region "Clear History"
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim result As Integer
-        result = MsgBox("Are you sure that you want to delete Super Web browsing history?.", MsgBoxStyle.OkCancel, "Delete History")
-        ' 1 is the value MsgBox returns for OK.
-        If result = 1 Then
+        If MsgBox("Are you sure that you want to delete Super Web browsing history?.", MsgBoxStyle.OkCancel, "Delete History") = MsgBoxResult.Ok Then
             TWBPHistory.DeleteHistory()
             ' This resets the scroll position and rebuilds the list from the emptied collection.
             History_Resize(Me, New System.EventArgs)
@@ -244,12 +241,10 @@ Partial Public Class History
     Private Sub DrawEyeCandyLabel_Over(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Entering a child label raises MouseLeave on its panel, so this restores the highlight on
         ' the parent.
-        Dim parentPanel As Control = sender.Parent
-        Panel_Over(CType(parentPanel, Panel), New System.EventArgs)
+        Panel_Over(sender.Parent, New System.EventArgs)
     End Sub
     Private Sub DrawEyeCandyLabel_Out(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim parentPanel As Control = sender.Parent
-        Panel_Out(CType(parentPanel, Panel), New System.EventArgs)
+        Panel_Out(sender.Parent, New System.EventArgs)
     End Sub
 
 #End Region
@@ -259,11 +254,11 @@ Partial Public Class History
     Private Sub AlignItemTitleToRight(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The time and link labels are found by name, since BringToFront moves the title to the
         ' front of the panel's Controls order.
-        sender.Location = New Point(CType(sender.Parent, Panel).Width - sender.Width, CType(sender.Parent, Panel).Controls.Item("itmTime").Location.Y)
+        sender.Location = New Point(sender.Parent.Width - sender.Width, sender.Parent.Controls.Item("itmTime").Location.Y)
 
-        If CType(sender.Parent, Panel).Controls.Item("itmLink").Location.X + CType(sender.Parent, Panel).Controls.Item("itmLink").Width >= sender.Location.X Then
+        If sender.Parent.Controls.Item("itmLink").Location.X + sender.Parent.Controls.Item("itmLink").Width >= sender.Location.X Then
             'the width of the title is too big! let's try to compress everything from the left to fit it in
-            sender.Location = New Point(CType(sender.Parent, Panel).Controls.Item("itmLink").Location.X + CType(sender.Parent, Panel).Controls.Item("itmLink").Width + 5, sender.Location.Y)
+            sender.Location = New Point(sender.Parent.Controls.Item("itmLink").Location.X + sender.Parent.Controls.Item("itmLink").Width + 5, sender.Location.Y)
         End If
 
     End Sub
@@ -279,9 +274,9 @@ Partial Public Class History
         ' Item(0) is the first header and Item(1) the first row, because a header is always added
         ' before its first row. For example, with pixels 500, a 19 px row and a 23 px header, this
         ' gives 500 + 19 + 23 + 21 = 563.
-        scrollPixels = pixels + CType(Panel3.Controls.Item(1), Panel).Height + CType(Panel3.Controls.Item(0), Label).Height + 15 + 6
+        scrollPixels = pixels + Panel3.Controls.Item(1).Height + Panel3.Controls.Item(0).Height + 15 + 6
 
-        If scrollPixels - CType(Panel3.Controls.Item(1), Panel).Height < Me.Height Then
+        If scrollPixels - Panel3.Controls.Item(1).Height < Me.Height Then
             VScrollBar1.Value = 0
             VScrollBar1.Enabled = False
         Else
@@ -289,7 +284,7 @@ Partial Public Class History
             VScrollBar1.Minimum = 0
             VScrollBar1.Maximum = scrollPixels - Panel3.Height
             ' This is one header plus one row plus gaps, for example 23 + 19 + 15 = 57.
-            VScrollBar1.LargeChange = CType(Panel3.Controls.Item(1), Panel).Height + CType(Panel3.Controls.Item(0), Label).Height + 15
+            VScrollBar1.LargeChange = Panel3.Controls.Item(1).Height + Panel3.Controls.Item(0).Height + 15
             VScrollBar1.SmallChange = 1
         End If
     End Sub
