@@ -180,7 +180,7 @@ Partial Public Class History
 
 #End Region
 #Region "Window Events"
-    Private Sub History_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub History_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
         MainApplication.PictureBox1.Visible = False
         MainApplication.Timer1.Stop()
     End Sub
